@@ -9,6 +9,10 @@
     <link href="../css/EMRStyle.css" rel="stylesheet" type="text/css" />
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet"
         type="text/css" />
+    <script type="text/javascript" src="../jqueryui/js/jquery.min.js"></script>
+    <script type="text/javascript" src="../jqueryui/js/jquery-ui.min.js"></script>
+    <script type="text/javascript" src="../jqueryui/js/jquery.datetimepicker.full.min.js"></script>
+    <script type="text/javascript" src="DialysisPlan.js"></script>
     <link href="../CSS/jquery.datetimepicker.css" rel="stylesheet" type="text/css" />
     <script type="text/javascript" src="../jqueryui/js/jquery.dataTables.js"></script>
     <script src="../jqueryui/js/jquery-DT-pagination.js" type="text/javascript"></script>

@@ -8,6 +8,7 @@ Namespace ASP
 
     Public Class dialysis_dialysisplan_aspx
         Inherits Global.Dialysis_DialysisPlan
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
