@@ -28,9 +28,9 @@ install() {
 database() {
     local cluster
     cluster=$(pg_lsclusters -h | awk 'NR==1 {print $1" "$2}')
-    pg_ctlcluster $cluster start 2>/dev/null || true
+    pg_ctlcluster $cluster start >/dev/null 2>&1 || true
     runuser -u postgres -- psql -q -v ON_ERROR_STOP=1 <<'SQL'
-DROP DATABASE IF EXISTS dialysis;
+DROP DATABASE IF EXISTS dialysis WITH (FORCE);
 DROP ROLE IF EXISTS dialysis;
 CREATE ROLE dialysis LOGIN PASSWORD 'dialysis';
 CREATE DATABASE dialysis OWNER dialysis;
