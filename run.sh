@@ -84,7 +84,7 @@ CONF
     echo $! > "$RUN/mono.pid"
     setsid nginx -c "$RUN/nginx.conf" -p "$RUN" > "$RUN/nginx.log" 2>&1 < /dev/null &
     for _ in $(seq 60); do
-        curl -s -o /dev/null "http://127.0.0.1:$PORT/SignIn.axd?ReturnUrl=/Img/OK.png" && return 0
+        curl -sf -o /dev/null "http://127.0.0.1:$PORT/SignIn.axd?ReturnUrl=/Img/OK.png" && return 0
         sleep 1
     done
     echo "The site did not start: see $RUN/mono.log" >&2
