@@ -14,6 +14,7 @@ Partial Public Class Dialysis_DialysisPlan
     Dim _objDialysis As New Dialysis
     Dim _genfn As New GenFunction
     Dim dvStatus As String
+    Dim _IsMenuAuthorize As String = "N"
 
 #End Region
 
@@ -47,7 +48,6 @@ Partial Public Class Dialysis_DialysisPlan
 
         Dim _dtUserMenu As New DataTable
         Dim _bLLMenu As New MenuBLL
-        Dim _IsMenuAuthorize As String = "N"
         _dtUserMenu = _bLLMenu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "DL", "S", "")
         If _dtUserMenu.Rows.Count > 0 Then
             For iCount = 0 To _dtUserMenu.Rows.Count - 1
@@ -430,7 +430,7 @@ Partial Public Class Dialysis_DialysisPlan
                 txtobjPrewght.Value = dbrow("DPN_OBPREWGT")
             End If
         End If
-        If Not IsDBNull(dbrow("DPN_OBSBP")) Then
+        If Not IsDBNull(dbrow("DPN_OBSBP")) AndAlso Not IsDBNull(dbrow("DPN_OBDBP")) Then
             If dbrow("DPN_OBDBP") > 0 Then
                 txtobjSBP.Value = dbrow("DPN_OBSBP")
                 txtobjDBP.Value = dbrow("DPN_OBDBP")
@@ -652,7 +652,7 @@ Partial Public Class Dialysis_DialysisPlan
 #End Region
 
 
-    Public Sub FillPlanDTO()
+    Public Function FillPlanDTO() As Boolean
         Try
             Dim intCommCheck As Integer = 0
             _objDialysisPlanDTO.DvSlno = txtSlNo.Value.Trim
@@ -858,11 +858,13 @@ Partial Public Class Dialysis_DialysisPlan
                 _objDialysisPlanDTO.LstCommorbidities.Add(objcomm)
             Next
 
+            Return True
         Catch ex As Exception
             Dim objGenFn As New GenFunction
             objGenFn.AddToLogFile("Method : " & MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            Return False
         End Try
-    End Sub
+    End Function
 
     Protected Sub rptrProcedures_ItemCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles rptrProcedures.ItemCommand
         Dim _dtProcedures As New DataTable
@@ -992,13 +994,14 @@ Partial Public Class Dialysis_DialysisPlan
 
     Protected Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If txtSlNo.Value.Trim.Length > 0 Then
-            FillPlanDTO()
+            Dim Filled As Boolean = FillPlanDTO()
             If txtobjPrewght.Value.Trim.Length <= 0 Then
                 _genfn.RunScript(Me, "$('#tab2').trigger('click');ShowError('Warning','Please enter preweight ');", False)
                 txtobjPrewght.Focus()
                 _genfn.RunScript(Me, "chkheparin();", True)
             Else
-                Dim Result As Boolean = _objDialysisBLL.SaveUpdateHDPlan(_objDialysisPlanDTO, _objDialysis, hidPageMode.Value)
+                Dim Completed As Boolean = _objDialysisBLL.GetDialysisVisits(_objDialysisPlanDTO.DvSlno, "").Select("DVC_STATUS = 'C'").Length > 0
+                Dim Result As Boolean = Filled AndAlso (_IsMenuAuthorize = "Y" OrElse Not Completed) AndAlso _objDialysisBLL.SaveUpdateHDPlan(_objDialysisPlanDTO, _objDialysis, hidPageMode.Value)
                 If Result Then
                     _genfn.RunScript(Me, "ShowSuccess();", True)
                     LoadDialProcedures(_objDialysisPlanDTO.DvSlno)

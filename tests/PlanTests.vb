@@ -109,6 +109,14 @@ Public Class PlanTests
         Assert.Null(SiteSession.Scalar("SELECT 1 FROM dialysis_plan WHERE dv_slno = @v", "v", visit))
         Assert.Null(SiteSession.Scalar("SELECT dvc_subjective FROM dialysis_visit WHERE dv_slno = @v", "v", visit))
         Assert.Null(SiteSession.Scalar("SELECT 1 FROM patient_commorbidity WHERE pt_no = 'P1002' AND cbc_code = 'HTN' AND pcc_status = 'Y'"))
+
+        ' A form that can't be read whole (no user code in the session for the comorbidities) is not saved in part.
+        Dim signedOut As New SiteSession(Nothing)
+        signedOut.Open("P1002", visit)
+        signedOut.SetValue("txtobjPrewght", "60")
+        signedOut.PostBack("btnSave")
+        Assert.Contains("ShowError('Error','Unable to save dialysis plan details');", signedOut.Html)
+        Assert.Null(SiteSession.Scalar("SELECT 1 FROM dialysis_plan WHERE dv_slno = @v", "v", visit))
     End Sub
 
     <Fact>
@@ -153,6 +161,12 @@ Public Class PlanTests
         Assert.DoesNotContain(DisableAll, withRight.Html)
         withRight.Open("P1001", 2)
         Assert.DoesNotContain(DisableAll, withRight.Html)
+
+        ' Posting the form anyway saves nothing for the user without the right.
+        withoutRight.SetValue("txtobjPrewght", "70")
+        withoutRight.PostBack("btnSave")
+        Assert.Contains("ShowError('Error','Unable to save dialysis plan details');", withoutRight.Html)
+        Assert.Equal(57D, SiteSession.Scalar("SELECT dpn_obprewgt FROM dialysis_plan WHERE dv_slno = 3"))
     End Sub
 
     <Fact>

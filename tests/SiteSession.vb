@@ -15,9 +15,10 @@ Public Class SiteSession
     Public Html As String
     Public Fields As New Dictionary(Of String, String)
 
+    ''' <summary>Signs the user in; Nothing leaves the session without a signed-in user.</summary>
     Public Sub New(ByVal userCode As String)
         _client = New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer()})
-        _client.GetAsync(SiteUrl & "/SignIn.axd?UserCode=" & userCode & "&UserName=" & userCode & "&HoCode=H1&ReturnUrl=/Img/OK.png").Result.EnsureSuccessStatusCode()
+        If userCode IsNot Nothing Then _client.GetAsync(SiteUrl & "/SignIn.axd?UserCode=" & userCode & "&UserName=" & userCode & "&HoCode=H1&ReturnUrl=/Img/OK.png").Result.EnsureSuccessStatusCode()
     End Sub
 
     Public Sub Open(ByVal ptNo As String, ByVal visitNo As Integer, Optional ByVal extra As String = "")
