@@ -30,7 +30,7 @@ Partial Public Class Dialysis_DialysisPlan
             FillCheckboxList()
             LoadDialProcedures(Request("VisitNo"))
             LoadPreviousPlanDetails(Request("VisitNo"))
-            LoadCommodities()
+            LoadCommorbidities()
             If Not IsNothing(Request("EditValue")) Then
                 If Request("EditValue") = "N" Then
                     cmbHivConfirm.Disabled = True
@@ -591,7 +591,7 @@ Partial Public Class Dialysis_DialysisPlan
         _genfn.RunScript(Me, "chkheparin();", True)
     End Sub
 
-    Public Sub LoadCommodities()
+    Public Sub LoadCommorbidities()
         Dim dtcommorbidities As New DataTable
         Dim commbll As New DialysisBLL
         dtcommorbidities = commbll.GetPatientCommorbidities(Request("Pt_No"))
@@ -623,7 +623,7 @@ Partial Public Class Dialysis_DialysisPlan
         End If
 
         'access type
-        Dim _dtAccType As DataTable = _objDialysisBLL.GelAllAccessTypes("")
+        Dim _dtAccType As DataTable = _objDialysisBLL.GetAllAccessTypes("")
         Dim dr2 As DataRow
         dr2 = _dtAccType.NewRow()
         dr2("AS_CODE") = ""

@@ -94,7 +94,7 @@ Namespace Cylaza.Mediware.CAS.Core
         End Function
 
         ''' <summary>The access types: all of them for an empty code.</summary>
-        Public Function GelAllAccessTypes(ByVal accessCode As String) As DataTable
+        Public Function GetAllAccessTypes(ByVal accessCode As String) As DataTable
             Return DataAccess.GetTable("SELECT as_code, asc_desc, asc_alias FROM access_type WHERE @code = '' OR as_code = @code ORDER BY asc_desc", "code", accessCode)
         End Function
 
