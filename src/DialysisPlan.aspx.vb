@@ -93,8 +93,8 @@ Partial Public Class Dialysis_DialysisPlan
             txtpostwght.Attributes.Add("data-max", Val(_dt.Rows(0)("WEIGHT_MAX")))
             txtpostwght.Attributes.Add("data-unit", "/Kg")
 
-            txtobjwghtgain.Attributes.Add("data-min", Val(-20))
-            txtobjwghtgain.Attributes.Add("data-max", Val(100))
+            txtobjwghtgain.Attributes.Add("data-min", -20)
+            txtobjwghtgain.Attributes.Add("data-max", 100)
             txtobjwghtgain.Attributes.Add("data-unit", "/Kg")
 
             txtobjRespiration.Attributes.Add("data-min", Val(_dt.Rows(0)("RESP_NORM_MIN")))
@@ -847,7 +847,7 @@ Partial Public Class Dialysis_DialysisPlan
             For Each item As ListItem In chkcommorbidities.Items
                 Dim objcomm As New Cylaza.Mediware.CAS.Core.PatientCommorbidities
                 objcomm.CommorbidityCode = item.Value
-                objcomm.PatientNo = Request("Pt_No").Trim().ToString()
+                objcomm.PatientNo = Request("Pt_No").Trim()
 
                 If item.Selected = True Then
                     objcomm.CommStat = "Y"
